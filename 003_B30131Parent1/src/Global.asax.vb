@@ -16,6 +16,10 @@ Partial Public Class [Global]
 
     End Sub
 
+    Private Sub InitializeComponent()
+
+    End Sub
+
 #End Region
 
     ''' <summary>

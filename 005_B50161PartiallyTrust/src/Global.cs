@@ -14,6 +14,10 @@ namespace B501_61_PartiallyTrust
 			InitializeComponent();
 		}
 
+		private void InitializeComponent()
+		{
+		}
+
 		public void Application_Start(Object sender, EventArgs e)
 		{
 		}
