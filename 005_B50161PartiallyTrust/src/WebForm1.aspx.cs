@@ -19,6 +19,9 @@ namespace B501_61_PartiallyTrust
 		private void InitializeComponent()
 		{
 		}
+
+		private global::System.Web.UI.WebControls.Label _Label1, _Label2, _Label3, _Label4, _Label5, _Label6;
+		private global::System.Web.UI.WebControls.Button _Button1, _Button2, _Button3;
 		
 		protected virtual global::System.Web.UI.WebControls.Label Label1 {
 			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
@@ -171,6 +174,11 @@ namespace B501_61_PartiallyTrust
 			System.IO.StreamReader objStreamReader = new System.IO.StreamReader("c:\\\\boot.ini");
 			Label4.Text = objStreamReader.ReadToEnd();
 			objStreamReader.Close();
+		}
+
+		private void Button3_Click(object sender, System.EventArgs e)
+		{
+			Label6.Text = System.Security.Principal.WindowsIdentity.GetCurrent().Name;
 		}
 	}
 }
