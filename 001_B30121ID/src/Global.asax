@@ -1,0 +1,1 @@
+<%@ Application Inherits="B301_21_ID.Global" %>

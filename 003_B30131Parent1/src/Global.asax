@@ -1,0 +1,1 @@
+<%@ Application Inherits="B301_31_Parent1.Global" %>

@@ -1,0 +1,1 @@
+<%@ Application Inherits="B301_11_identity.Global" %>

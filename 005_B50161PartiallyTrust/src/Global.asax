@@ -1,0 +1,1 @@
+<%@ Application Inherits="B501_61_PartiallyTrust.Global" %>
