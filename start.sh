@@ -13,8 +13,8 @@ for dir in "$root"/00*/; do
 done
 run=$(mktemp -d)
 # Windows sets COMPUTERNAME; boot.ini comes from stubs/c:/, which MONO_IOMAP lets c:\\boot.ini reach.
-(cd "$root/stubs" && COMPUTERNAME=${COMPUTERNAME:-$(hostname)} MONO_IOMAP=all \
-    exec fastcgi-mono-server4 --applications="$apps" --socket=tcp:127.0.0.1:9000) &
+export COMPUTERNAME=${COMPUTERNAME:-$(hostname)}
+(cd "$root/stubs" && MONO_IOMAP=all exec fastcgi-mono-server4 --applications="$apps" --socket=tcp:127.0.0.1:9000) &
 mono_pid=$!
 nginx -p "$run/" -c "$root/nginx.conf" -g 'daemon off;' &
 nginx_pid=$!
