@@ -27,7 +27,5 @@ else
         kill -0 $mono_pid $nginx_pid || exit 1
         sleep 1
     done
-    status=0
-    "$@" || status=$?
-    exit $status
+    "$@"
 fi
